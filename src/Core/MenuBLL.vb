@@ -1,0 +1,24 @@
+Imports Npgsql
+
+Namespace Cylaza.Mediware.CAS.Core
+
+    Public Class MenuBLL
+
+        ''' <summary>
+        ''' The menu rights of the user in the hospital for the module and menu type, under the parent menu
+        ''' where one is given, with the column CMENU_UNIQUEID.
+        ''' </summary>
+        Public Function GetUserMenuData(hoCode As String, userCode As String, userName As String, menuModule As String, menuType As String, parent As String) As DataTable
+            Dim dt As New DataTable()
+            Using con As NpgsqlConnection = OpenConnection(), adapter As New NpgsqlDataAdapter(CreateCommand(con,
+                "SELECT m.cmenu_uniqueid AS ""CMENU_UNIQUEID"", m.cmenu_parent, u.username FROM usermenu m JOIN appuser u ON u.hocode = m.hocode AND u.usercode = m.usercode" &
+                " WHERE m.hocode = @p0 AND m.usercode = @p1 AND m.cmenu_module = @p2 AND m.cmenu_type = @p3 AND (@p4 = '' OR m.cmenu_parent = @p4)",
+                hoCode, userCode, menuModule, menuType, parent))
+                adapter.Fill(dt)
+            End Using
+            Return dt
+        End Function
+
+    End Class
+
+End Namespace
