@@ -7,6 +7,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()> _
     Public Class emr_accidentregwoundcertificate_aspx
         Inherits Global.EMR_AccidentRegWoundCertificate
+        Implements System.Web.SessionState.IRequiresSessionState
 
         ''' <summary>
         ''' These fields are shared by every request for this page type and are filled once by the
