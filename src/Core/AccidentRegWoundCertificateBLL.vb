@@ -51,6 +51,18 @@ Namespace Cylaza.Mediware.CAS.Core
             Return SaveRow("policeintimation", IntimationKeys, IntimationColumns, dto)
         End Function
 
+        ''' <summary>
+        ''' The doctors whose name contains the text, by name, with the columns docode and doname.
+        ''' </summary>
+        Public Function GetDoctors(name As String) As DataTable
+            Dim dt As New DataTable()
+            Using con As NpgsqlConnection = OpenConnection(), adapter As New NpgsqlDataAdapter(CreateCommand(con,
+                "SELECT docode, doname FROM doctor WHERE doname ILIKE '%' || @p0 || '%' ORDER BY doname", If(name, "")))
+                adapter.Fill(dt)
+            End Using
+            Return dt
+        End Function
+
     End Class
 
 End Namespace
