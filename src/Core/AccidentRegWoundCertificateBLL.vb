@@ -55,12 +55,7 @@ Namespace Cylaza.Mediware.CAS.Core
         ''' The doctors whose name contains the text, by name, with the columns docode and doname.
         ''' </summary>
         Public Function GetDoctors(name As String) As DataTable
-            Dim dt As New DataTable()
-            Using con As NpgsqlConnection = OpenConnection(), adapter As New NpgsqlDataAdapter(CreateCommand(con,
-                "SELECT docode, doname FROM doctor WHERE doname ILIKE '%' || @p0 || '%' ORDER BY doname", If(name, "")))
-                adapter.Fill(dt)
-            End Using
-            Return dt
+            Return LoadTable("SELECT docode, doname FROM doctor WHERE doname ILIKE '%' || @p0 || '%' ORDER BY doname", If(name, ""))
         End Function
 
     End Class

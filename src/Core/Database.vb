@@ -23,6 +23,14 @@ Namespace Cylaza.Mediware.CAS.Core
             Return cmd
         End Function
 
+        Public Function LoadTable(sql As String, ParamArray values() As Object) As DataTable
+            Dim dt As New DataTable()
+            Using con As NpgsqlConnection = OpenConnection(), adapter As New NpgsqlDataAdapter(CreateCommand(con, sql, values))
+                adapter.Fill(dt)
+            End Using
+            Return dt
+        End Function
+
         ''' <summary>
         ''' Fills dto from the first row the query gives, column by column; Nothing where it gives no row.
         ''' Null columns leave the property as it is.

@@ -1,5 +1,3 @@
-Imports Npgsql
-
 Namespace Cylaza.Mediware.CAS.Core
 
     Public Class MenuBLL
@@ -9,14 +7,9 @@ Namespace Cylaza.Mediware.CAS.Core
         ''' where one is given, with the column CMENU_UNIQUEID.
         ''' </summary>
         Public Function GetUserMenuData(hoCode As String, userCode As String, userName As String, menuModule As String, menuType As String, parent As String) As DataTable
-            Dim dt As New DataTable()
-            Using con As NpgsqlConnection = OpenConnection(), adapter As New NpgsqlDataAdapter(CreateCommand(con,
-                "SELECT m.cmenu_uniqueid AS ""CMENU_UNIQUEID"", m.cmenu_parent, u.username FROM usermenu m JOIN appuser u ON u.hocode = m.hocode AND u.usercode = m.usercode" &
+            Return LoadTable("SELECT m.cmenu_uniqueid AS ""CMENU_UNIQUEID"", m.cmenu_parent, u.username FROM usermenu m JOIN appuser u ON u.hocode = m.hocode AND u.usercode = m.usercode" &
                 " WHERE m.hocode = @p0 AND m.usercode = @p1 AND m.cmenu_module = @p2 AND m.cmenu_type = @p3 AND (@p4 = '' OR m.cmenu_parent = @p4)",
-                hoCode, userCode, menuModule, menuType, parent))
-                adapter.Fill(dt)
-            End Using
-            Return dt
+                hoCode, userCode, menuModule, menuType, parent)
         End Function
 
     End Class
