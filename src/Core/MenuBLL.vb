@@ -7,8 +7,8 @@ Namespace Cylaza.Mediware.CAS.Core
         ''' where one is given, with the column CMENU_UNIQUEID.
         ''' </summary>
         Public Function GetUserMenuData(hoCode As String, userCode As String, userName As String, menuModule As String, menuType As String, parent As String) As DataTable
-            Return LoadTable("SELECT m.cmenu_uniqueid AS ""CMENU_UNIQUEID"", m.cmenu_parent, u.username FROM usermenu m JOIN appuser u ON u.hocode = m.hocode AND u.usercode = m.usercode" &
-                " WHERE m.hocode = @p0 AND m.usercode = @p1 AND m.cmenu_module = @p2 AND m.cmenu_type = @p3 AND (@p4 = '' OR m.cmenu_parent = @p4)",
+            Return LoadTable("SELECT cmenu_uniqueid AS ""CMENU_UNIQUEID"" FROM usermenu" &
+                " WHERE hocode = @p0 AND usercode = @p1 AND cmenu_module = @p2 AND cmenu_type = @p3 AND (@p4 = '' OR cmenu_parent = @p4)",
                 hoCode, userCode, menuModule, menuType, parent)
         End Function
 
