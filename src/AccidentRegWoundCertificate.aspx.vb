@@ -246,6 +246,7 @@ Partial Class EMR_AccidentRegWoundCertificate
             End If
 
         Catch ex As Exception
+            RunScript("ShowError('Error','Failed to save Data');", True)
             genFun.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
 
@@ -285,6 +286,7 @@ Partial Class EMR_AccidentRegWoundCertificate
                 RunScript("ShowError('Error','Failed to save Data');", True)
             End If
         Catch ex As Exception
+            RunScript("ShowError('Error','Failed to save Data');", True)
             genFun.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -390,6 +392,7 @@ Partial Class EMR_AccidentRegWoundCertificate
     End Sub
 
     Private Sub SaveApproveCancel()
+        If Not LoadSpecificRights() Then Exit Sub
         Dim objPIDal As New AccidentRegWoundCertificateBLL()
         If objPIDal.RegApproval(hidArSlno.Value, hdnApprove.Value, "N", Request("Pt_No"), txtReason.Value) Then
             txtApprove.Value = ""

@@ -85,6 +85,13 @@ Public Class PageTests
         Assert.Equal("Dr. Rajesh Kumar", Site.ValueOf(approved, "txtApprove"))
         Assert.True(Site.Ran(approved, "DisableCntrls();"))
 
+        ' A user without the right neither cancels the approval nor approves it again with another doctor.
+        Dim nurse As Site = Site.SignedIn("NURSE")
+        nurse.PostBack(url, nurse.Get(url), "btnReasonSave", Fields("txtReason", "Wrong doctor"))
+        Assert.Equal("Dr. Rajesh Kumar", Site.ValueOf(site.Get(url), "txtApprove"))
+        nurse.PostBack(url, nurse.Get(url), "btnApprove", Fields("txtApprove", "Dr. Anita Menon", "hdnApprove", "D001"))
+        Assert.Equal("Dr. Rajesh Kumar", Site.ValueOf(site.Get(url), "txtApprove"))
+
         Dim noReason As String = site.PostBack(url, approved, "btnReasonSave", Fields("txtReason", ""))
         Assert.Contains("Cancel reason cannot be empty", noReason)
         Assert.Contains("$('#btnAppCancel').click();", noReason)

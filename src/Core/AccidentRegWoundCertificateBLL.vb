@@ -31,12 +31,12 @@ Namespace Cylaza.Mediware.CAS.Core
         End Function
 
         ''' <summary>
-        ''' Flag "Y" approves the certificate by doCode; "N" cancels its approval with the reason.
+        ''' Flag "Y" approves the certificate by doCode where it is not approved yet; "N" cancels its approval with the reason.
         ''' </summary>
         Public Function RegApproval(arSlno As String, doCode As String, flag As String, ptNo As String, reason As String) As Boolean
             Dim slno As Integer
             If Not Integer.TryParse(arSlno, slno) Then Return False
-            Dim sql As String = If(flag = "Y", "UPDATE accidentreg SET approvedocode = @p0 WHERE arslno = @p1 AND ptno = @p2",
+            Dim sql As String = If(flag = "Y", "UPDATE accidentreg SET approvedocode = @p0 WHERE arslno = @p1 AND ptno = @p2 AND approvedocode IS NULL",
                                    "UPDATE accidentreg SET approvedocode = NULL, cancelreason = @p3 WHERE arslno = @p1 AND ptno = @p2")
             Using con As NpgsqlConnection = OpenConnection()
                 Return CreateCommand(con, sql, doCode, slno, ptNo, reason).ExecuteNonQuery() > 0
