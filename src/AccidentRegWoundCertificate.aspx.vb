@@ -89,8 +89,8 @@ Partial Class EMR_AccidentRegWoundCertificate
                 RunScript("ChangeLbl();", True)
             End With
         Catch ex As Exception
-            Dim generr As New GenFunction()
-            generr.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            Dim genFun As New GenFunction()
+            genFun.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
 
@@ -253,7 +253,7 @@ Partial Class EMR_AccidentRegWoundCertificate
     End Sub
 
     Private Sub SavePoliceIntimation()
-        Dim objPIDal As New AccidentRegWoundCertificateBLL()
+        Dim objBll As New AccidentRegWoundCertificateBLL()
         Dim objPIDto As New PoliceIntimationDto()
         Dim genFun As New GenFunction()
 
@@ -279,7 +279,7 @@ Partial Class EMR_AccidentRegWoundCertificate
 
             End With
 
-            If objPIDal.SavePoliceIntimation(objPIDto) Then
+            If objBll.SavePoliceIntimation(objPIDto) Then
                 RunScript("ShowSuccess('Data updated successfully');", True)
                 RunScript("$('#btnPIprint').removeAttr('disabled');", True)
             Else
@@ -293,7 +293,7 @@ Partial Class EMR_AccidentRegWoundCertificate
 
     Private Sub LoadPoliceIntimation()
 
-        Dim objPIDal As New AccidentRegWoundCertificateBLL()
+        Dim objBll As New AccidentRegWoundCertificateBLL()
         Dim objPIDto As New PoliceIntimationDto()
         Dim genFun As New GenFunction()
         Dim VisitNo As String = ""
@@ -303,7 +303,7 @@ Partial Class EMR_AccidentRegWoundCertificate
             Else
                 VisitNo = Request("IpNo")
             End If
-            objPIDto = objPIDal.LoadPoliceIntimation(Request("Pt_No"), VisitNo, Request("DoCode"))
+            objPIDto = objBll.LoadPoliceIntimation(Request("Pt_No"), VisitNo, Request("DoCode"))
             If IsNothing(objPIDto) Then Exit Sub
 
             With objPIDto
@@ -384,8 +384,8 @@ Partial Class EMR_AccidentRegWoundCertificate
     End Sub
 
     Private Sub SaveApprove()
-        Dim objPIDal As New AccidentRegWoundCertificateBLL()
-        If objPIDal.RegApproval(hidArSlno.Value, hdnApprove.Value, "Y", Request("Pt_No"), "") Then
+        Dim objBll As New AccidentRegWoundCertificateBLL()
+        If objBll.RegApproval(hidArSlno.Value, hdnApprove.Value, "Y", Request("Pt_No"), "") Then
             RunScript("ShowError('Info','Approved successfully');", True)
         End If
 
@@ -393,8 +393,8 @@ Partial Class EMR_AccidentRegWoundCertificate
 
     Private Sub SaveApproveCancel()
         If Not LoadSpecificRights() Then Exit Sub
-        Dim objPIDal As New AccidentRegWoundCertificateBLL()
-        If objPIDal.RegApproval(hidArSlno.Value, hdnApprove.Value, "N", Request("Pt_No"), txtReason.Value) Then
+        Dim objBll As New AccidentRegWoundCertificateBLL()
+        If objBll.RegApproval(hidArSlno.Value, hdnApprove.Value, "N", Request("Pt_No"), txtReason.Value) Then
             txtApprove.Value = ""
             hdnApprove.Value = ""
             txtReason.Value = ""
