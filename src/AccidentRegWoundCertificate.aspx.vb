@@ -26,8 +26,8 @@ Partial Class EMR_AccidentRegWoundCertificate
 
                 hidArSlno.Value = .ArSlno
                 txtWCNo.Value = .WCNo
-                txtDOI.Value = CDate(.DOI).ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
-                txtDTExam.Value = CDate(.DTExam).ToString("dd/MM/yyyy hh:mm:ss tt", Globalization.CultureInfo.InvariantCulture)
+                txtDOI.Value = .DOI.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
+                txtDTExam.Value = .DTExam.ToString("dd/MM/yyyy hh:mm:ss tt", Globalization.CultureInfo.InvariantCulture)
                 txtIdf1.Value = .Idf1
                 txtIdf2.Value = .Idf2
                 txtWhomBRT.Value = .WhomBRT
@@ -60,7 +60,7 @@ Partial Class EMR_AccidentRegWoundCertificate
                 txtpolicerptno.Value = .policerptno
                 txtpolicestation.Value = .policestation
 
-                If .InfoDate <> Date.MinValue Then txtInfoDate.Value = CDate(.InfoDate).ToString("dd/MM/yyyy hh:mm:ss tt", Globalization.CultureInfo.InvariantCulture)
+                If .InfoDate <> Date.MinValue Then txtInfoDate.Value = .InfoDate.ToString("dd/MM/yyyy hh:mm:ss tt", Globalization.CultureInfo.InvariantCulture)
                 If .PMInform = True Then
                     OptPMInformNo.Checked = False
                     OptPMInformYes.Checked = True
@@ -79,8 +79,8 @@ Partial Class EMR_AccidentRegWoundCertificate
                 txtWponorPoisn.Value = .WponorPoisn
                 txtRemarks.Value = .Remarks
                 cmbNatureInjuri.Text = .NatureInjuri
-                If .AdmDate <> Date.MinValue Then txtAdmDate.Value = CDate(.AdmDate).ToString("dd/MM/yyyy hh:mm:ss tt", Globalization.CultureInfo.InvariantCulture)
-                If .DisDate <> Date.MinValue Then txtDisDate.Value = CDate(.DisDate).ToString("dd/MM/yyyy hh:mm:ss tt", Globalization.CultureInfo.InvariantCulture)
+                If .AdmDate <> Date.MinValue Then txtAdmDate.Value = .AdmDate.ToString("dd/MM/yyyy hh:mm:ss tt", Globalization.CultureInfo.InvariantCulture)
+                If .DisDate <> Date.MinValue Then txtDisDate.Value = .DisDate.ToString("dd/MM/yyyy hh:mm:ss tt", Globalization.CultureInfo.InvariantCulture)
                 CmbPayType.Text = .PayType
                 txtPayNo.Value = .PayNo
                 txtApprove.Value = .ApproveDocname
@@ -310,7 +310,7 @@ Partial Class EMR_AccidentRegWoundCertificate
 
                 txtPIref.Value = .PIrefno
                 txtPIto.Value = .PIto
-                txtDate.Value = CDate(.PIdate).ToString("dd/MM/yyyy hh:mm:ss tt", Globalization.CultureInfo.InvariantCulture)
+                txtDate.Value = .PIdate.ToString("dd/MM/yyyy hh:mm:ss tt", Globalization.CultureInfo.InvariantCulture)
                 hiddata1.Value = .PIdata1
                 hiddata2.Value = .PIdata2
                 hidoptionval.Value = .PIoption
